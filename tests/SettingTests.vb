@@ -87,6 +87,7 @@ Public Class SettingTests
         End Using
         Dim Dir = Path.GetFileName(Folder), Txt = "TXTファイル(*.txt)"
         Assert.Equal({Dir, "a.txt", Txt, Dir, "b.txt", Txt, "refused"}, Seen)
+        Directory.Delete(Folder, True)
     End Sub
 
     <Fact>
