@@ -1,5 +1,3 @@
-Imports System.IO
-
 ''' <summary>
 ''' Starts the Option dialog as its caller uses it: SetInfo, ShowDialog, then GetInfo.
 ''' </summary>
